@@ -147,7 +147,6 @@ Public Class frmScreen
         ' sleep hour variables only apply to bell, not alert, or alarm.
         Dim dtSleep As Date  ' date sleep time occurs next
         Dim dtWake As Date  ' date of wake-up
-        Const cHoursInWeek As Integer = 7
         Try
             ' if sleep time equals wake time, no sleep entry.
             If My.Settings.setBellAsleep = My.Settings.setBellAwake Then
@@ -162,7 +161,7 @@ Public Class frmScreen
                 dtSleep = DateAdd(DateInterval.Day, 1, dtSleep)
             End If
             ' wake time following the sleep time
-            dtWake = DateAdd(cHoursInWeek, My.Settings.setBellAwake, Now.Date)
+            dtWake = DateAdd(DateInterval.Hour, My.Settings.setBellAwake, Now.Date)
             ' The wake time is pushed forward a day at most twice so that it lands after the next
             ' sleep time. Example: sleep 22, wake 7, now 23:00 gives sleep at tomorrow 22:00; wake
             ' at today 07:00 becomes tomorrow 07:00, which is still earlier, so it becomes the day
@@ -546,7 +545,7 @@ Public Class frmScreen
     End Sub
 
     Private Sub lFooter_Click(ByVal sender As Object, _
-                              ByVal e As System.EventArgs)
+                              ByVal e As System.EventArgs) Handles lFooter.Click
         'close the form regardless of input to the footer
         subScreenReset()
     End Sub

@@ -57,6 +57,37 @@ Partial Public Class frmSettings
     End Sub
 
     ''' <summary>
+    ''' True when the saved settings are complete by the rules funValidateTab applies tab by tab.
+    ''' Shows no message.
+    ''' </summary>
+    Public Function funValidateSettings() As Boolean
+        funValidateSettings = False
+        Try
+            With My.Settings
+                'user
+                If .setUserName = "" Then Exit Function
+                'email, with username and password when authenticating
+                If .setEmailFrom = "" Or .setEmailServer = "" Then Exit Function
+                If .setEmailAuth And (.setEmailUsername = "" Or IsNothing(.setEmailPassword)) Then Exit Function
+                'bell
+                If .setBellFile <> "bell" AndAlso Not System.IO.File.Exists(.setBellFile) Then Exit Function
+                'alarm
+                If .setAlarmTo = "" Or InStr(.setAlarmTo, "@") = 0 Or InStr(.setAlarmTo, ".") = 0 Or .setAlarmMessage = "" Then Exit Function
+                'alert
+                If .setAlertEnabled And (.setAlertTo = "" Or InStr(.setAlertTo, "@") = 0 Or InStr(.setAlertTo, ".") = 0 Or .setAlertMessage = "") Then Exit Function
+                'check-in
+                If .setCheckInEnabled And (.setCheckInTo = "" Or InStr(.setCheckInTo, "@") = 0 Or InStr(.setCheckInTo, ".") = 0 Or .setCheckInMessage = "") Then Exit Function
+                'own site
+                If .setScreenChoice = 3 And .setScreenSite = "" Then Exit Function
+            End With
+            funValidateSettings = True
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Copies My.Settings into the controls. Titles and descriptions are set first. If any
     ''' assignment throws, the rest are skipped and the exception text is shown.
     ''' </summary>
@@ -297,6 +328,8 @@ Partial Public Class frmSettings
 
             'save settings 
             My.Settings.Save()
+            'and back them up for a reinstall
+            subSaveReg()
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally

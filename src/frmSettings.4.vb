@@ -53,12 +53,12 @@ Partial Public Class frmSettings
                         funValidateTab = False
                         Exit Function
                     End If
-                    ' Username and domain are only trimmed and checked when authentication is
-                    ' enabled.
+                    ' Username and password are only checked, and username and domain trimmed, when
+                    ' authentication is enabled.
                     If chkEmailAuthenticate.CheckState = CheckState.Checked Then
                         txtEmailUsername.Text = Trim(txtEmailUsername.Text)
                         txtEmailDomain.Text = Trim(txtEmailDomain.Text)
-                        If txtEmailUsername.Text = "" Or txtEmailServer.Text = "" Then
+                        If txtEmailUsername.Text = "" Or txtEmailPassword.Text = "" Then
                             MsgBox("As authentication is enabled, both your email username and password are required.", MsgBoxStyle.OkOnly, My.Application.Info.Title)
                             funValidateTab = False
                             Exit Function
@@ -429,7 +429,7 @@ Partial Public Class frmSettings
         Finally
         End Try
     End Sub
-    Private Sub upBellDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdScreenUser.CheckedChanged
+    Private Sub upBellDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udBellDelay.ValueChanged
         Call upBellDelay_Update()
     End Sub
     Private Sub upBellDelay_Update()
@@ -441,7 +441,7 @@ Partial Public Class frmSettings
         Finally
         End Try
     End Sub
-    Private Sub udAlertDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdScreenUser.CheckedChanged
+    Private Sub udAlertDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udAlertDelay.ValueChanged
         Call udAlertDelay_Update()
     End Sub
     Private Sub udAlertDelay_Update()
@@ -452,7 +452,7 @@ Partial Public Class frmSettings
         Finally
         End Try
     End Sub
-    Private Sub udAlarmDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdScreenUser.CheckedChanged
+    Private Sub udAlarmDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udAlarmDelay.ValueChanged
         Call udAlarmDelay_Update()
     End Sub
     Private Sub udAlarmDelay_Update()
@@ -463,7 +463,7 @@ Partial Public Class frmSettings
         Finally
         End Try
     End Sub
-    Private Sub udCheckInDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdScreenUser.CheckedChanged
+    Private Sub udCheckInDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udCheckInDelay.ValueChanged
         Call udCheckInDelay_Update()
     End Sub
     Private Sub udCheckInDelay_Update()

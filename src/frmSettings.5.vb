@@ -197,7 +197,7 @@ Partial Public Class frmSettings
 
     End Sub
 
-    Private Sub txtEmailServer_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdScreenUser.CheckedChanged
+    Private Sub txtEmailServer_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmailServer.GotFocus
         txtEmailServer_Update()
     End Sub
 
@@ -219,7 +219,7 @@ Partial Public Class frmSettings
 
     End Sub
 
-    Private Sub txtEmailFrom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdScreenUser.CheckedChanged
+    Private Sub txtEmailFrom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmailFrom.GotFocus
         txtEmailFrom_Update()
     End Sub
 

@@ -454,13 +454,26 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Property setEmailPassword() As Object
+        Public Property setEmailPassword() As Byte()
             Get
-                Return Me("setEmailPassword")
+                Return CType(Me("setEmailPassword"), Byte())
             End Get
             Set
                 Me("setEmailPassword") = value
             End Set
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.Alrovan.My.MySettings
+            Get
+                Return Global.Alrovan.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

@@ -1,0 +1,46 @@
+''' <summary>
+''' The licence splash: the user accepts or declines the terms of use, kept in
+''' My.Settings.setLicenceOK. Once accepted it closes by itself, so the screensaver is not held up.
+''' </summary>
+Public Class frmSplash
+
+    Private Sub frmSplash_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            lTitle.Text = "2CUROK ver. " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor
+            ' already accepted: close after a few seconds
+            tClose.Enabled = My.Settings.setLicenceOK
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+        End Try
+    End Sub
+
+    Private Sub cmdAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAccept.Click
+        Try
+            tClose.Enabled = False
+            My.Settings.setLicenceOK = True
+            My.Settings.Save()
+            Me.Close()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+        End Try
+    End Sub
+
+    Private Sub cmdDecline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDecline.Click
+        Try
+            tClose.Enabled = False
+            My.Settings.setLicenceOK = False
+            My.Settings.Save()
+            Me.Close()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+        End Try
+    End Sub
+
+    Private Sub tClose_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tClose.Tick
+        tClose.Enabled = False
+        Me.Close()
+    End Sub
+End Class
