@@ -1,0 +1,142 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helper: runs every test on one long-lived UI thread, answers message boxes and the
+''' program's dialogs as a user would, gives each test a complete saved configuration and reads
+''' the mail stand-in's maildir.
+''' </summary>
+Friend Module UI
+    Public Const cMailDir As String = "/tmp/2curok-mail"
+    Public Const cSoundFile As String = "/tmp/2curok_sound.raw"
+
+    ''' <summary>Every message box text answered during the test, and the dialogs seen.</summary>
+    Public Messages As New List(Of String)
+    ''' <summary>
+    ''' Given a message box text or a dialog's name, the button to click; Nothing clicks the
+    ''' first of "I accept", "Yes" and "OK"; "" leaves the dialog open.
+    ''' </summary>
+    Public Reply As Func(Of String, String)
+
+    Private ReadOnly queue As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private uiThread As Threading.Thread
+
+    Public Sub Run(ByVal body As Action)
+        If uiThread Is Nothing Then
+            uiThread = New Threading.Thread(AddressOf subLoop)
+            uiThread.SetApartmentState(Threading.ApartmentState.STA)
+            uiThread.IsBackground = True
+            uiThread.Start()
+        End If
+        Dim exError As Exception = Nothing
+        Dim evDone As New Threading.ManualResetEvent(False)
+        queue.Add(Sub()
+                      Try
+                          Messages.Clear()
+                          Reply = Function(s) Nothing
+                          subSettings()
+                          For Each strFile In IO.Directory.GetFiles(IO.Directory.CreateDirectory(cMailDir & "/new").FullName) : IO.File.Delete(strFile) : Next
+                          body()
+                      Catch ex As Exception
+                          exError = ex
+                      Finally
+                          For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                              If f.Visible AndAlso Not f.Modal Then f.Dispose()
+                          Next
+                          evDone.Set()
+                      End Try
+                  End Sub)
+        evDone.WaitOne()
+        If exError IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(exError).Throw()
+    End Sub
+
+    Private Sub subLoop()
+        Dim tAnswer As New Timer With {.Interval = 150}
+        AddHandler tAnswer.Tick, AddressOf subAnswer
+        tAnswer.Start()
+        For Each a In queue.GetConsumingEnumerable()
+            a()
+        Next
+    End Sub
+
+    Private Sub subAnswer(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If Not f.Visible Then Continue For
+            Dim strText As String = f.Name
+            If f.GetType.Name = "MessageBoxForm" Then
+                strText = CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+            ElseIf Not (TypeOf f Is Alrovan.frmSplash Or TypeOf f Is Alrovan.frmAlarm) Then
+                Continue For
+            End If
+            Dim strButton As String = Reply(strText)
+            If strButton = "" And strButton IsNot Nothing Then Continue For
+            Dim buttons = f.Controls.OfType(Of Button)()
+            Dim cmd = buttons.FirstOrDefault(Function(b) b.Text = strButton)
+            If strButton Is Nothing Then cmd = {"I accept", "Yes", "OK"}.Select(Function(t) buttons.FirstOrDefault(Function(b) b.Text = t)).FirstOrDefault(Function(b) b IsNot Nothing)
+            If f Is Alrovan.My.MyProject.Forms.frmAlarm Then strText &= " " & Alrovan.My.MyProject.Forms.frmAlarm.lAlarm.Text
+            Messages.Add(strText)
+            cmd.PerformClick()
+        Next
+    End Sub
+
+    ''' <summary>Lets the forms run until blDone or the seconds pass; returns blDone.</summary>
+    Public Function Pump(ByVal iSeconds As Double, Optional ByVal blDone As Func(Of Boolean) = Nothing) As Boolean
+        Dim dtEnd As Date = Now.AddSeconds(iSeconds)
+        Do While Now < dtEnd
+            Application.DoEvents()
+            If blDone IsNot Nothing AndAlso blDone() Then Return True
+            Threading.Thread.Sleep(20)
+        Loop
+        Return blDone IsNot Nothing AndAlso blDone()
+    End Function
+
+    ''' <summary>The emails delivered to the mail stand-in since the test began, as sent.</summary>
+    Public Function Mails() As List(Of String)
+        Return IO.Directory.GetFiles(cMailDir & "/new").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Select(Function(f) IO.File.ReadAllText(f)).ToList
+    End Function
+
+    ''' <summary>Waits for an email whose text holds strFind.</summary>
+    Public Function WaitMail(ByVal strFind As String, Optional ByVal iSeconds As Integer = 15) As String
+        Pump(iSeconds, Function() Mails.Any(Function(m) m.Contains(strFind)))
+        Return Mails.FirstOrDefault(Function(m) m.Contains(strFind))
+    End Function
+
+    Public Function Settings() As Alrovan.My.MySettings
+        Return Alrovan.My.MySettings.Default
+    End Function
+
+    ''' <summary>A complete configuration, with the licence already accepted.</summary>
+    Private Sub subSettings()
+        With Settings()
+            .setLicenceOK = True
+            .setReqDone = True
+            .setUserName = "Jo Tester" : .setUserAddress = "1 High Street" : .setUserPhone = "0123 456"
+            .setEmailFrom = "jo@mail.example" : .setEmailServer = "localhost" : .setEmailAuth = False
+            .setEmailUsername = "" : .setEmailPassword = Nothing : .setEmailDomain = ""
+            .setBellFile = "bell" : .setBellDelay = 24 : .setBellAsleep = 21 : .setBellAwake = 8
+            .setAlertEnabled = True : .setAlertDelay = 25 : .setAlertTo = "alert@mail.example" : .setAlertMessage = "Alert text"
+            .setAlarmDelay = 48 : .setAlarmTo = "alarm@mail.example" : .setAlarmMessage = "Alarm text"
+            .setCheckInEnabled = True : .setCheckInDelay = 24 : .setCheckInTo = "checkin@mail.example" : .setCheckInMessage = "Check-in text"
+            .setScreenChoice = 1 : .setScreenSite = ""
+            .set2CheckInLast = Date.MinValue
+            .Save()
+        End With
+    End Sub
+
+    ''' <summary>Shows the wizard as the program does and lets its start run.</summary>
+    Public Function Wizard() As Alrovan.frmSettings
+        Dim f As New Alrovan.frmSettings
+        f.Show()
+        Pump(1)
+        Return f
+    End Function
+
+    ''' <summary>Moves the wizard to tab iTab with Next, as a user would.</summary>
+    Public Sub GoToTab(ByVal f As Alrovan.frmSettings, ByVal iTab As Integer)
+        Do While f.tabSettings.SelectedIndex < iTab
+            Dim iWas As Integer = f.tabSettings.SelectedIndex
+            f.cmdNext.PerformClick()
+            Pump(0.2)
+            Assert.True(f.tabSettings.SelectedIndex > iWas, "Next stayed on tab " & iWas & ": " & String.Join("|", Messages))
+        Loop
+    End Sub
+End Module
