@@ -192,6 +192,8 @@ Partial Public Class frmSettings
             End If
             'load settings
             Call subLoadSettings()
+            ' declining the licence closes the form (Mono disposes its controls at once)
+            If Me.IsDisposed Then Exit Sub
             'do wizard bits and update
             subUpdateTabWizard()
             ' These calls run after loading so that dependent labels and enabled states match the

@@ -39,6 +39,11 @@ Public Class frmSplash
         End Try
     End Sub
 
+    Private Sub frmSplash_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' let go of the form shown under it, which closes at once when the licence is declined
+        Me.Owner = Nothing
+    End Sub
+
     Private Sub tClose_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tClose.Tick
         tClose.Enabled = False
         Me.Close()

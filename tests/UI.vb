@@ -125,7 +125,11 @@ Friend Module UI
     ''' <summary>Shows the wizard as the program does and lets its start run.</summary>
     Public Function Wizard() As Alrovan.frmSettings
         Dim f As New Alrovan.frmSettings
-        f.Show()
+        Try
+            f.Show()
+        Catch ex As ObjectDisposedException When f.IsDisposed
+            ' closed in its Load (licence declined), as My.MyApplication.OnRun allows
+        End Try
         Pump(1)
         Return f
     End Function

@@ -35,3 +35,30 @@ Public Class WizardTests
             End Sub)
     End Sub
 End Class
+Partial Public Class WizardTests
+
+    <Fact> Public Sub Job02_LicenceDeclineClosesAcceptGoesOn()
+        Run(Sub()
+                Settings.setLicenceOK = False
+                Settings.setAlarmTo = ""
+                Reply = Function(s) If(s = "frmSplash", "I do not accept", Nothing)
+                Dim f = Wizard()
+                Assert.False(f.Visible)
+                Assert.Equal({"frmSplash"}, Messages)
+                Reply = Function(s) Nothing
+                f = Wizard()
+                Assert.True(f.Visible)
+                Assert.True(Settings.setLicenceOK)
+            End Sub)
+    End Sub
+
+    <Fact> Public Sub Job02_AcceptedLicenceClosesByItself()
+        Run(Sub()
+                Reply = Function(s) If(s = "frmSplash", "", Nothing)
+                Dim dtStart As Date = Now
+                Dim f = Wizard()
+                Assert.True(f.Visible)
+                Assert.InRange((Now - dtStart).TotalSeconds, 2, 8)
+            End Sub)
+    End Sub
+End Class

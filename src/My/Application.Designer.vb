@@ -10,6 +10,14 @@ Namespace My
             Return MyBase.OnStartup(e)
         End Function
 
+        Protected Overrides Sub OnRun()
+            Try
+                MyBase.OnRun()
+            Catch ex As ObjectDisposedException When Me.MainForm Is Nothing OrElse Me.MainForm.IsDisposed
+                ' Mono disposes a form closed in its Load (licence declined): nothing is left to run
+            End Try
+        End Sub
+
         Protected Overrides Sub OnCreateMainForm()
             If Me.CommandLineArgs.Count > 0 AndAlso LCase(Left(Me.CommandLineArgs(0), 2)) = "/s" Then
                 Me.MainForm = Global.Alrovan.frmScreen
