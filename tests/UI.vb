@@ -12,8 +12,8 @@ Friend Module UI
     ''' <summary>Every message box text answered during the test, and the dialogs seen.</summary>
     Public Messages As New List(Of String)
     ''' <summary>
-    ''' Given a message box text or a dialog's name, the button to click; Nothing clicks the
-    ''' first of "I accept", "Yes" and "OK"; "" leaves the dialog open.
+    ''' Given a message box text, the program's dialog's name or another dialog's title, the button
+    ''' to click; Nothing clicks the first of "I accept", "Yes" and "OK"; "" leaves it open.
     ''' </summary>
     Public Reply As Func(Of String, String)
 
@@ -34,7 +34,7 @@ Friend Module UI
                           Messages.Clear()
                           Reply = Function(s) Nothing
                           subSettings()
-                          For Each strFile In IO.Directory.GetFiles(IO.Directory.CreateDirectory(cMailDir & "/new").FullName) : IO.File.Delete(strFile) : Next
+                          For Each strFile In IO.Directory.GetFiles(cMailDir & "/new") : IO.File.Delete(strFile) : Next
                           body()
                       Catch ex As Exception
                           exError = ex
@@ -61,22 +61,32 @@ Friend Module UI
     Private Sub subAnswer(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
             If Not f.Visible Then Continue For
-            Dim strText As String = f.Name
+            Dim strText As String = f.Text
             If f.GetType.Name = "MessageBoxForm" Then
                 strText = CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-            ElseIf Not (TypeOf f Is Alrovan.frmSplash Or TypeOf f Is Alrovan.frmAlarm) Then
+            ElseIf TypeOf f Is Alrovan.frmSplash Or TypeOf f Is Alrovan.frmAlarm Then
+                strText = f.Name
+            ElseIf Not f.Modal Then
                 Continue For
             End If
             Dim strButton As String = Reply(strText)
             If strButton = "" And strButton IsNot Nothing Then Continue For
-            Dim buttons = f.Controls.OfType(Of Button)()
-            Dim cmd = buttons.FirstOrDefault(Function(b) b.Text = strButton)
-            If strButton Is Nothing Then cmd = {"I accept", "Yes", "OK"}.Select(Function(t) buttons.FirstOrDefault(Function(b) b.Text = t)).FirstOrDefault(Function(b) b IsNot Nothing)
-            If f Is Alrovan.My.MyProject.Forms.frmAlarm Then strText &= " " & Alrovan.My.MyProject.Forms.frmAlarm.lAlarm.Text
+            Dim buttons = funButtons(f)
+            Dim cmd = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = strButton)
+            If strButton Is Nothing Then cmd = {"I accept", "Yes", "OK"}.Select(Function(t) buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = t)).FirstOrDefault(Function(b) b IsNot Nothing)
+            If TypeOf f Is Alrovan.frmAlarm Then strText &= " " & CType(f, Alrovan.frmAlarm).lAlarm.Text
             Messages.Add(strText)
             cmd.PerformClick()
         Next
     End Sub
+
+    Private Function funButtons(ByVal c As Control) As List(Of Button)
+        Dim buttons = c.Controls.OfType(Of Button).ToList
+        For Each child As Control In c.Controls
+            buttons.AddRange(funButtons(child))
+        Next
+        Return buttons
+    End Function
 
     ''' <summary>Lets the forms run until blDone or the seconds pass; returns blDone.</summary>
     Public Function Pump(ByVal iSeconds As Double, Optional ByVal blDone As Func(Of Boolean) = Nothing) As Boolean
