@@ -68,7 +68,7 @@ Module modCommon
         funEmailToFix = ""
         Try
             Dim strAddresses() As String = strTo.Split(New Char() {","c, ";"c, " "c, ControlChars.Tab, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-            funEmailToFix = Join(strAddresses, ",")
+            funEmailToFix = String.Join(",", strAddresses)
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally

@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Test helper: runs every test on one long-lived UI thread, answers message boxes and the
+''' Test helper: runs each test on a UI thread of its own, answers message boxes and the
 ''' program's dialogs as a user would, gives each test a complete saved configuration and reads
 ''' the mail stand-in's maildir.
 ''' </summary>
@@ -17,45 +17,35 @@ Friend Module UI
     ''' </summary>
     Public Reply As Func(Of String, String)
 
-    Private ReadOnly queue As New System.Collections.Concurrent.BlockingCollection(Of Action)
-    Private uiThread As Threading.Thread
-
+    ''' <summary>Runs body on a new UI thread, with the dialogs answered and the forms closed after.</summary>
     Public Sub Run(ByVal body As Action)
-        If uiThread Is Nothing Then
-            uiThread = New Threading.Thread(AddressOf subLoop)
-            uiThread.SetApartmentState(Threading.ApartmentState.STA)
-            uiThread.IsBackground = True
-            uiThread.Start()
-        End If
         Dim exError As Exception = Nothing
-        Dim evDone As New Threading.ManualResetEvent(False)
-        queue.Add(Sub()
-                      Try
-                          Messages.Clear()
-                          Reply = Function(s) Nothing
-                          subSettings()
-                          For Each strFile In IO.Directory.GetFiles(cMailDir & "/new") : IO.File.Delete(strFile) : Next
-                          body()
-                      Catch ex As Exception
-                          exError = ex
-                      Finally
-                          For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
-                              If f.Visible AndAlso Not f.Modal Then f.Dispose()
-                          Next
-                          evDone.Set()
-                      End Try
-                  End Sub)
-        evDone.WaitOne()
+        Dim tUI As New Threading.Thread(Sub()
+                                            Dim tAnswer As New Timer With {.Interval = 150}
+                                            AddHandler tAnswer.Tick, AddressOf subAnswer
+                                            tAnswer.Start()
+                                            Try
+                                                Messages.Clear()
+                                                Reply = Function(s) Nothing
+                                                subSettings()
+                                                For Each strFile In IO.Directory.GetFiles(cMailDir & "/new") : IO.File.Delete(strFile) : Next
+                                                body()
+                                            Catch ex As Exception
+                                                exError = ex
+                                            Finally
+                                                tAnswer.Dispose()
+                                                Alrovan.My.MyProject.Computer.Audio.Stop()
+                                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                                    f.Dispose()
+                                                Next
+                                                Alrovan.My.MyProject.Forms.frmSplash = Nothing
+                                                Alrovan.My.MyProject.Forms.frmAlarm = Nothing
+                                            End Try
+                                        End Sub)
+        tUI.SetApartmentState(Threading.ApartmentState.STA)
+        tUI.Start()
+        tUI.Join()
         If exError IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(exError).Throw()
-    End Sub
-
-    Private Sub subLoop()
-        Dim tAnswer As New Timer With {.Interval = 150}
-        AddHandler tAnswer.Tick, AddressOf subAnswer
-        tAnswer.Start()
-        For Each a In queue.GetConsumingEnumerable()
-            a()
-        Next
     End Sub
 
     Private Sub subAnswer(ByVal sender As Object, ByVal e As EventArgs)
