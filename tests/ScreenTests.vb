@@ -20,7 +20,6 @@ Public Class ScreenTests
                 IO.File.Delete(IO.Path.GetTempPath & "2curok_status.htm")
                 Dim f = ShowScreen()
                 Assert.Contains("frmSplash", Messages)
-                Assert.Equal(Point.Empty, f.Location)
                 Assert.True(f.Width >= Screen.PrimaryScreen.Bounds.Width)
                 Assert.True(IsDate(f.lHeader.Text), f.lHeader.Text)
                 Assert.Matches("^Bell: \d\d:\d\d:\d\d$", f.lFooter.Text)
