@@ -15,22 +15,10 @@ Public Class frmSplash
         End Try
     End Sub
 
-    Private Sub cmdAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAccept.Click
+    Private Sub cmdAnswer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAccept.Click, cmdDecline.Click
         Try
             tClose.Enabled = False
-            My.Settings.setLicenceOK = True
-            My.Settings.Save()
-            Me.Close()
-        Catch ex As Exception
-            MsgBox(ex.ToString)
-        Finally
-        End Try
-    End Sub
-
-    Private Sub cmdDecline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDecline.Click
-        Try
-            tClose.Enabled = False
-            My.Settings.setLicenceOK = False
+            My.Settings.setLicenceOK = sender Is cmdAccept
             My.Settings.Save()
             Me.Close()
         Catch ex As Exception
