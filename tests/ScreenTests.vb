@@ -34,7 +34,7 @@ Public Class ScreenTests
                 IO.File.Delete(cSoundFile)
                 Settings.set2BellDue = Now.AddSeconds(-1)
                 Assert.True(Pump(5, Function() f.lFooter.Text.StartsWith("Alert: ")), f.lFooter.Text)
-                Assert.True(Pump(5, Function() IO.File.Exists(cSoundFile)), "the bell did not ring")
+                Assert.True(Sounded(), "the bell did not ring")
                 subRaise(f, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                 Assert.False(f.Visible)
                 Pump(1)

@@ -89,6 +89,11 @@ Friend Module UI
         Return blDone IsNot Nothing AndAlso blDone()
     End Function
 
+    ''' <summary>Waits for the sound stand-in's file to be written, at the pace of a card.</summary>
+    Public Function Sounded() As Boolean
+        Return Pump(5, Function() IO.File.Exists(cSoundFile) AndAlso New IO.FileInfo(cSoundFile).Length > 0)
+    End Function
+
     ''' <summary>The emails delivered to the mail stand-in since the test began, as sent.</summary>
     Public Function Mails() As List(Of String)
         Return IO.Directory.GetFiles(cMailDir & "/new").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Select(Function(f) IO.File.ReadAllText(f)).ToList

@@ -91,7 +91,7 @@ Public Class WizardTabTests
                 Assert.Equal({"(10 PM)", "(7 AM)", "(9 hours)"}, {f.lBellAsleep.Text, f.lBellAwake.Text, f.lSleeping.Text})
                 IO.File.Delete(cSoundFile)
                 f.cmdPlay.PerformClick()
-                Assert.True(New IO.FileInfo(cSoundFile).Length > 0, "the built-in bell played nothing")
+                Assert.True(Sounded(), "the built-in bell played nothing")
                 f.udBellDelay.Value = 30
                 Assert.Equal("Scheduled to ring 30 hours after 2CUROK screensaver starts.", f.lTestBell.Text)
                 f.cmdNext.PerformClick()
@@ -206,7 +206,7 @@ Public Class WizardTabTests
                 Next
                 IO.File.Delete(cSoundFile)
                 f.cmdTestBell.PerformClick()
-                Assert.True(IO.File.Exists(cSoundFile))
+                Assert.True(Sounded(), "the bell test played nothing")
                 ' with no mail server the button says so
                 Settings.setEmailServer = "mail.invalid"
                 f.cmdTestAlarm.PerformClick()
