@@ -18,15 +18,17 @@ Module modCommon
 #Region " Email "
 
     ''' <summary>
-    ''' Sends one plain-text email from the saved From address through the saved server. strTo is
-    ''' a comma-separated list. Returns False on any failure and shows no message, since the
-    ''' screensaver must not stop on a dialog.
+    ''' Sends one plain-text email from the saved From address through the saved server, with a
+    ''' blind copy to that address. strTo is a comma-separated list. Returns False on any failure
+    ''' and shows no message, since the screensaver must not stop on a dialog.
     ''' </summary>
     Public Function funSendEmail(ByVal strTo As String, ByVal strSubject As String, ByVal strHead As String, ByVal strBody As String, ByVal strSignature As String) As Boolean
         funSendEmail = False
         Try
             Dim strText As String = strHead & vbCrLf & vbCrLf & strBody & vbCrLf & vbCrLf & strSignature
             Using mmMessage As New System.Net.Mail.MailMessage(My.Settings.setEmailFrom, strTo, strSubject, strText)
+                'the user's own copy of every email, unless it already goes to them
+                If Not mmMessage.To.Contains(mmMessage.From) Then mmMessage.Bcc.Add(mmMessage.From)
                 Using smtpServer As New System.Net.Mail.SmtpClient(My.Settings.setEmailServer)
                     If My.Settings.setEmailAuth Then
                         smtpServer.Credentials = New System.Net.NetworkCredential(My.Settings.setEmailUsername, funDecrypt(My.Settings.setEmailPassword), My.Settings.setEmailDomain)

@@ -52,6 +52,7 @@ Public Class ScreenTests
                 Assert.Contains("To: alert@mail.example", strMail)
                 Assert.Contains("Alert text", strMail)
                 Assert.Contains("Jo Tester", strMail)
+                Assert.Matches("X-RcptTo: .*jo@mail\.example", strMail)
                 Assert.StartsWith("Alarm: ", f.lFooter.Text)
                 ' job 21: the reset email goes to those who had the alert
                 subRaise(f.lFooter, "OnClick", EventArgs.Empty)

@@ -195,7 +195,9 @@ Public Class WizardTabTests
                 GoToTab(f, 10)
                 f.cmdTestEmail.PerformClick()
                 Assert.Contains("Test email sent.  Check your own email inbox.", Messages)
-                Assert.Contains("To: jo@mail.example", WaitMail("Test Email Access"))
+                Dim strOwn As String = WaitMail("Test Email Access")
+                Assert.Contains("To: jo@mail.example", strOwn)
+                Assert.Matches("X-RcptTo: jo@mail\.example\r?\n", strOwn)
                 For Each cmd In {f.cmdTestAlert, f.cmdTestAlarm, f.cmdTestCheckIn}
                     cmd.PerformClick()
                 Next
@@ -203,6 +205,9 @@ Public Class WizardTabTests
                     Dim strMail As String = WaitMail("To: " & strFind)
                     Assert.Contains("This is a test email only.", strMail)
                     Assert.Contains("Jo Tester", strMail)
+                    ' the user's own copy goes as a blind copy
+                    Assert.Matches("X-RcptTo: .*jo@mail\.example", strMail)
+                    Assert.DoesNotMatch("\nTo: .*jo@mail\.example", strMail)
                 Next
                 IO.File.Delete(cSoundFile)
                 f.cmdTestBell.PerformClick()
