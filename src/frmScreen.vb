@@ -14,6 +14,7 @@ Public Class frmScreen
     Dim blStageAlarm As Boolean 'did we go to the alarm stage (and send alarm email)?
     Dim isActive As Boolean = False ' form is active until mouse or key is pressed
     Dim mouseLocation As Point         'screen mouse location used by mouse_move events.
+    Dim iPageHour As Integer ' hour of the last page load, for the hourly reload
 
     Private Sub frmScreen_FormClosing(ByVal sender As Object, _
                                       ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -338,6 +339,7 @@ Public Class frmScreen
     Public Sub subSetPage()
         ' sets browser to correct page
         ' 1 = local status page, 2 = default web page, otherwise the configured site
+        iPageHour = Now.Hour
 
         If My.Settings.setScreenChoice = 1 Then
             ' This path must match the file written by subWriteSettings.
@@ -379,11 +381,11 @@ Public Class frmScreen
             lHeader.Text = CStr(Now)
 
             ' reload the page every hour
-            If funRight(lHeader.Text, 5) = "00:00" Then subSetPage()
+            If Now.Hour <> iPageHour Then subSetPage()
 
 
             ' every ten seconds, set focus on footer
-            If funRight(lHeader.Text, 1) = "0" Then
+            If Now.Second Mod 10 = 0 Then
                 Me.Activate()
                 Me.Focus()
                 lFooter.Focus()

@@ -828,7 +828,7 @@ Partial Public Class frmSettings
         Me.txtEmailServer.Name = "txtEmailServer"
         Me.txtEmailServer.Size = New System.Drawing.Size(356, 26)
         Me.txtEmailServer.TabIndex = 1
-        Me.txtEmailServer.Text = "Please enter the server name of your outgoing email server eg smtp.ispname.com."
+        Me.ttTips.SetToolTip(Me.txtEmailServer, "Please enter the server name of your outgoing email server eg smtp.ispname.com.")
         '
         'Label24
         '
@@ -1625,7 +1625,7 @@ Partial Public Class frmSettings
         '
         'cdgOpenBell
         '
-        Me.cdgOpenBell.DefaultExt = "*.wav"
+        Me.cdgOpenBell.DefaultExt = "wav"
         Me.cdgOpenBell.ShowReadOnly = True
         '
         'lHelp

@@ -7,8 +7,8 @@ Partial Public Class frmSettings
     ''' subSaveTabValues.
     ''' </summary>
     Public Function funValidateTab(ByVal iTab As UInt32) As Boolean
-        ' Starts True so tabs with no checks pass. An exception is only reported by the Catch and
-        ' does not by itself make the result False.
+        ' Starts True so tabs with no checks pass. An exception is reported by the Catch and fails
+        ' the tab.
         funValidateTab = True
         'Check each tabs values validity
         Try
@@ -79,7 +79,7 @@ Partial Public Class frmSettings
                     ' Delays must stay strictly ordered, bell < alert < alarm. Each correction
                     ' returns False so the user sees the new value, and the next Next checks
                     ' again. Only one value is corrected per call. NumericUpDown throws if bell +
-                    ' 1 is above its Maximum, and the Catch reports that.
+                    ' 1 is above its Maximum, and the Catch reports that and fails the tab.
                     If chkAlertEnable.CheckState = CheckState.Checked And udBellDelay.Value >= udAlertDelay.Value Then
                         MsgBox("Resetting alert delay to be later than bell delay.", MsgBoxStyle.OkOnly, My.Application.Info.Title)
                         udAlertDelay.Value = udBellDelay.Value + 1
@@ -197,6 +197,7 @@ Partial Public Class frmSettings
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
+            funValidateTab = False
         Finally
         End Try
     End Function

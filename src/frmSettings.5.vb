@@ -290,6 +290,7 @@ Partial Public Class frmSettings
                 MsgBox(".Net version 2.0 was found.", MsgBoxStyle.OkOnly, My.Application.Info.Title)
                 chkReqNet.CheckState = CheckState.Checked
                 cmdReqNet.Visible = False
+                regCheckNet.Close()
             End If
 
         Catch exError As Exception

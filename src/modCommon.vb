@@ -89,13 +89,6 @@ Module modCommon
     End Sub
 
     ''' <summary>
-    ''' Strings.Right for forms, where Right is the form's own property.
-    ''' </summary>
-    Public Function funRight(ByVal strText As String, ByVal iLength As Integer) As String
-        Return Right(strText, iLength)
-    End Function
-
-    ''' <summary>
     ''' Drops the fraction of a second from a TimeSpan's text: "1.02:03:04.5678901" gives
     ''' "1.02:03:04". A dot before the last colon separates the days and stays.
     ''' </summary>

@@ -18,6 +18,8 @@ Public Class ScreenTests
     <Fact> Public Sub Job16_StartFullScreenClockStatusPageAndCountdown()
         Run(Sub()
                 IO.File.Delete(IO.Path.GetTempPath & "2curok_status.htm")
+                ' a clock that ends in AM or PM, as in the US
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
                 Dim f = ShowScreen()
                 Assert.Contains("frmSplash", Messages)
                 Assert.True(f.Width >= Screen.PrimaryScreen.Bounds.Width)
@@ -25,6 +27,11 @@ Public Class ScreenTests
                 Assert.Matches("^Bell: \d\d:\d\d:\d\d$", f.lFooter.Text)
                 Assert.Contains("Bell due:", IO.File.ReadAllText(IO.Path.GetTempPath & "2curok_status.htm"))
                 Assert.Equal("Loading 2CUROK activation status", f.lURKStatus.Text)
+                ' every ten seconds the settings are saved
+                Settings.setUserPhone = "0123 999"
+                Pump(11)
+                Settings.Reload()
+                Assert.Equal("0123 999", Settings.setUserPhone)
             End Sub)
     End Sub
 
