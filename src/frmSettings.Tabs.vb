@@ -14,11 +14,11 @@ Partial Public Class frmSettings
         Try
 
             Select Case iTab
-                Case 0 'Wizard Starts
+                Case cWizWelcome 'Wizard Starts
                     'Do nothing for this step
-                Case 1 'Show Introduction
+                Case cWizWizard 'Show Introduction
                     'Do nothing for this step
-                Case 2 'Requirements
+                Case cWizRequire 'Requirements
                     ' Once the requirements have been accepted, this tab passes at once on later
                     ' visits. Exit Function also skips subSaveTabValues for it.
                     If My.Settings.setReqDone = True Then Exit Function
@@ -35,7 +35,7 @@ Partial Public Class frmSettings
                     Else
                         My.Settings.setReqDone = True
                     End If
-                Case 3 'User
+                Case cWizUser 'User
                     ' The trimmed text is written back, so the saved name has no outer spaces and
                     ' a name of only spaces counts as empty.
                     txtUserName.Text = Trim(txtUserName.Text)
@@ -45,7 +45,7 @@ Partial Public Class frmSettings
                         txtUserName.Focus()
                         Exit Function
                     End If
-                Case 4 'Email
+                Case cWizEmail 'Email
                     txtEmailFrom.Text = Trim(txtEmailFrom.Text)
                     txtEmailServer.Text = Trim(txtEmailServer.Text)
                     If txtEmailFrom.Text = "" Or txtEmailServer.Text = "" Then
@@ -65,7 +65,7 @@ Partial Public Class frmSettings
                         End If
                     End If
 
-                Case 5 'Bell
+                Case cWizBell 'Bell
                     ' An empty box means the built-in bell sound, stored as the word "bell".
                     If txtBellFile.Text = "" Then txtBellFile.Text = "bell"
                     ' Dir returns "" for a path that does not exist. The "bell" value skips the
@@ -103,7 +103,7 @@ Partial Public Class frmSettings
                             Exit Function
                         End If
                     End If
-                Case 6 'Alert
+                Case cWizAlert 'Alert
                     If chkAlertEnable.CheckState = CheckState.Checked Then
                         'Ensure that there is at list the to field and make sure that is is has the proper email address format.
                         txtAlertTo.Text = funEmailToFix(txtAlertTo.Text)
@@ -136,7 +136,7 @@ Partial Public Class frmSettings
                         End If
                     End If
                 ' The alarm has no enable box, so recipients and a message are always required.
-                Case 7 'Alarm
+                Case cWizAlarm 'Alarm
                     'Ensure that there is at list the to field and make sure that is is has the proper email address format.
                     txtAlarmTo.Text = funEmailToFix(txtAlarmTo.Text)
                     If txtAlarmTo.Text = "" Or InStr(txtAlarmTo.Text, "@") = 0 Or InStr(txtAlarmTo.Text, ".") = 0 Then
@@ -163,7 +163,7 @@ Partial Public Class frmSettings
                         funValidateTab = False
                         Exit Function
                     End If
-                Case 8 'Check In
+                Case cWizCheckIn 'Check In
                     If chkCheckInEnable.CheckState = CheckState.Checked Then
                         txtCheckInTo.Text = funEmailToFix(txtCheckInTo.Text)
                         If txtCheckInTo.Text = "" Or InStr(txtCheckInTo.Text, "@") = 0 Or InStr(txtCheckInTo.Text, ".") = 0 Then
@@ -178,7 +178,7 @@ Partial Public Class frmSettings
                             Exit Function
                         End If
                     End If
-                Case 9 'Screen Saver
+                Case cWizScreen 'Screen Saver
                     txtScreenSite.Text = Trim(txtScreenSite.Text)
                     ' A site address is only required when the user's own site is chosen.
                     If rdScreenUser.Checked And txtScreenSite.Text = "" Then
@@ -186,7 +186,7 @@ Partial Public Class frmSettings
                         funValidateTab = False
                         Exit Function
                     End If
-                Case 10 'No Checks
+                Case cWizFinish 'No Checks
                     'Do nothing for this step
             End Select
             ' Every failed check leaves by Exit Function, so reaching here with True means the tab
@@ -212,7 +212,7 @@ Partial Public Class frmSettings
             Select Case tabSettings.SelectedIndex
                 Case tabSettings.TabCount - 1 'Last Screen
                     cmdNext.Text = "Finish"
-                Case 0 'Start
+                Case cWizWelcome 'Start
                     cmdBack.Visible = False
                 Case Else 'Normal Screens
                     cmdNext.Text = "Next >"
@@ -233,16 +233,16 @@ Partial Public Class frmSettings
     End Sub
     Public Sub subSetTitles()
         Try
-            strWizTitles(0) = "2CUROK Settings - Welcome"
-            strWizTitles(2) = "2CUROK Settings - Requirements"
-            strWizTitles(1) = "2CUROK Settings - Wizard"
-            strWizTitles(3) = "2CUROK Settings - User Information"
-            strWizTitles(4) = "2CUROK Settings - Email Settings"
-            strWizTitles(5) = "2CUROK Settings - Bell Settings"
-            strWizTitles(6) = "2CUROK Settings - Alert Settings"
-            strWizTitles(7) = "2CUROK Settings - Alarm Settings"
-            strWizTitles(8) = "2CUROK Settings - Check In Settings"
-            strWizTitles(9) = "2CUROK Settings - Display Screen"
+            strWizTitles(cWizWelcome) = "2CUROK Settings - Welcome"
+            strWizTitles(cWizRequire) = "2CUROK Settings - Requirements"
+            strWizTitles(cWizWizard) = "2CUROK Settings - Wizard"
+            strWizTitles(cWizUser) = "2CUROK Settings - User Information"
+            strWizTitles(cWizEmail) = "2CUROK Settings - Email Settings"
+            strWizTitles(cWizBell) = "2CUROK Settings - Bell Settings"
+            strWizTitles(cWizAlert) = "2CUROK Settings - Alert Settings"
+            strWizTitles(cWizAlarm) = "2CUROK Settings - Alarm Settings"
+            strWizTitles(cWizCheckIn) = "2CUROK Settings - Check In Settings"
+            strWizTitles(cWizScreen) = "2CUROK Settings - Display Screen"
             strWizTitles(cWizFinish) = "2CUROK Settings - Finish"
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -252,16 +252,16 @@ Partial Public Class frmSettings
     Public Sub subSetDescriptions()
         Try
             'Add descriptions
-            strWizDescriptions(0) = "2CUROK screensaver uses your computer to keep those close to you informed as to your mobility and whether you may need help."
-            strWizDescriptions(2) = "2CUROK has minimum requirements for it to work for you."
-            strWizDescriptions(1) = "This wizard will allow you to configure 2CUROK to update your friends and family of your mobility status by sending automated emails."
-            strWizDescriptions(3) = "Your user settings will be used to identify who your automated 2CUROK emails belong to and details so people can visit or call you."
-            strWizDescriptions(4) = "2CUROK need's your email settings so that it can send email alerts and alarms from your computer using your Internet connection."
-            strWizDescriptions(5) = "The bell is used to remind you to reset the 2CUROK countdown screensaver thus showing that you are mobile. This helps prevent false alarms."
-            strWizDescriptions(6) = "Use an email alert to warn your primary contact(s) that you may need help." & vbCrLf & "This alert is optional and can be used as an extra, more frequent, check."
-            strWizDescriptions(7) = "Use the alarm email to tell friends, family and contacts that you need help as soon as possible."
-            strWizDescriptions(8) = "Check In is not an alarm, rather it sends out a regular email updating the recipient(s) when you last activity was and therefore when you were last mobile."
-            strWizDescriptions(9) = "The last configuration screen controls what is displayed when the screensave is activated."
+            strWizDescriptions(cWizWelcome) = "2CUROK screensaver uses your computer to keep those close to you informed as to your mobility and whether you may need help."
+            strWizDescriptions(cWizRequire) = "2CUROK has minimum requirements for it to work for you."
+            strWizDescriptions(cWizWizard) = "This wizard will allow you to configure 2CUROK to update your friends and family of your mobility status by sending automated emails."
+            strWizDescriptions(cWizUser) = "Your user settings will be used to identify who your automated 2CUROK emails belong to and details so people can visit or call you."
+            strWizDescriptions(cWizEmail) = "2CUROK need's your email settings so that it can send email alerts and alarms from your computer using your Internet connection."
+            strWizDescriptions(cWizBell) = "The bell is used to remind you to reset the 2CUROK countdown screensaver thus showing that you are mobile. This helps prevent false alarms."
+            strWizDescriptions(cWizAlert) = "Use an email alert to warn your primary contact(s) that you may need help." & vbCrLf & "This alert is optional and can be used as an extra, more frequent, check."
+            strWizDescriptions(cWizAlarm) = "Use the alarm email to tell friends, family and contacts that you need help as soon as possible."
+            strWizDescriptions(cWizCheckIn) = "Check In is not an alarm, rather it sends out a regular email updating the recipient(s) when you last activity was and therefore when you were last mobile."
+            strWizDescriptions(cWizScreen) = "The last configuration screen controls what is displayed when the screensave is activated."
             strWizDescriptions(cWizFinish) = "Your settings are now complete.  Feel free to test each component."
         Catch ex As Exception
             MsgBox(ex.ToString)

@@ -263,14 +263,14 @@ Partial Public Class frmSettings
         Try
             'on entry iTab is the active tab
             Select Case iTab
-                Case 0, 1, 2, 10
+                Case cWizWelcome, cWizWizard, cWizRequire, cWizFinish
                     'no data to save on these tabs
-                Case 3
+                Case cWizUser
                     'save user settings
                     My.Settings.setUserName = txtUserName.Text
                     My.Settings.setUserAddress = txtUserAddress.Text
                     My.Settings.setUserPhone = txtUserPhone.Text
-                Case 4
+                Case cWizEmail
                     'save email settings
                     My.Settings.setEmailFrom = Trim(txtEmailFrom.Text)
                     My.Settings.setEmailServer = Trim(txtEmailServer.Text)
@@ -286,13 +286,13 @@ Partial Public Class frmSettings
                         My.Settings.setEmailPassword = funEncrypt(txtEmailPassword.Text)
                     End If
                     My.Settings.setEmailDomain = Trim(txtEmailDomain.Text)
-                Case 5
+                Case cWizBell
                     'save bell settings
                     My.Settings.setBellFile = txtBellFile.Text
                     My.Settings.setBellDelay = udBellDelay.Value
                     My.Settings.setBellAsleep = udBellAsleep.Value
                     My.Settings.setBellAwake = udBellAwake.Value
-                Case 6
+                Case cWizAlert
                     'alert
                     My.Settings.setAlertEnabled = False
                     If chkAlertEnable.CheckState = CheckState.Checked Then My.Settings.setAlertEnabled = True
@@ -300,19 +300,19 @@ Partial Public Class frmSettings
                     ' Recipient lists pass through funEmailToFix before they are stored.
                     My.Settings.setAlertTo = funEmailToFix(txtAlertTo.Text)
                     My.Settings.setAlertMessage = Trim(txtAlertMessage.Text)
-                Case 7
+                Case cWizAlarm
                     'alarm
                     My.Settings.setAlarmDelay = udAlarmDelay.Value
                     My.Settings.setAlarmTo = funEmailToFix(txtAlarmTo.Text)
                     My.Settings.setAlarmMessage = Trim(txtAlarmMessage.Text)
-                Case 8
+                Case cWizCheckIn
                     'check-in
                     My.Settings.setCheckInEnabled = False
                     If chkCheckInEnable.CheckState = CheckState.Checked Then My.Settings.setCheckInEnabled = True
                     My.Settings.setCheckInDelay = udCheckInDelay.Value
                     My.Settings.setCheckInTo = funEmailToFix(txtCheckInTo.Text)
                     My.Settings.setCheckInMessage = Trim(txtCheckInMessage.Text)
-                Case 9
+                Case cWizScreen
                     'screen waker
                     Dim inChoice As UInt32
                     ' The site is stored only with the user option. The other options leave the

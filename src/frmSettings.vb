@@ -65,18 +65,18 @@ Partial Public Class frmSettings
 	Friend WithEvents ttTips As System.Windows.Forms.ToolTip
 
     ''' <summary>
-    ''' VB array bounds are upper indices, so (10) gives 11 slots, 0 to 10. That is one title and
-    ''' one description per wizard step, from cWizWelcome through cWizFinish.
+    ''' VB array bounds are upper indices, so (cWizFinish) gives 11 slots, 0 to 10. That is one
+    ''' title and one description per wizard step, from cWizWelcome through cWizFinish.
     ''' </summary>
-    Private strWizTitles(10) As String, strWizDescriptions(10) As String, blFinish As Boolean
+    Private strWizTitles(cWizFinish) As String, strWizDescriptions(cWizFinish) As String, blFinish As Boolean
     ''' <summary>
-    ''' Wizard step indices, used as positions in strWizTitles and strWizDescriptions. Each value
-    ''' must stay unique and within 0 to 10.
+    ''' Wizard step indices, which are also the tab indices, used as positions in strWizTitles and
+    ''' strWizDescriptions. Each value must stay unique and within 0 to cWizFinish.
     ''' </summary>
     Private Const cWizWelcome = 0, cWizWizard = 1, cWizRequire = 2, cWizUser = 3, cWizEmail = 4
     ''' <summary>
-    ''' cWizFinish is the highest index and must equal the arrays' upper bound. Adding a step means
-    ''' raising both bounds, or lookups for the new step will go out of range.
+    ''' cWizFinish is the highest index and the arrays' upper bound, so a step added after it must
+    ''' become the new cWizFinish.
     ''' </summary>
     Private Const cWizBell = 5, cWizAlert = 6, cWizAlarm = 7, cWizCheckIn = 8, cWizScreen = 9, cWizFinish = 10
 
