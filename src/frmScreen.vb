@@ -108,25 +108,25 @@ Public Class frmScreen
             My.Settings.set2Activated = dtActivate
             ' Only the bell due time is adjusted for sleep hours. Alert and alarm keep their plain
             ' delays from activation.
-            My.Settings.set2BellDue = funCheckSleep(DateAdd(strInterval, CInt(My.Settings.setBellDelay), dtActivate))
+            My.Settings.set2BellDue = funCheckSleep(DateAdd(strInterval, My.Settings.setBellDelay, dtActivate))
 
             If My.Settings.setAlertEnabled Then
-                My.Settings.set2AlertDue = DateAdd(strInterval, CInt(My.Settings.setAlertDelay), dtActivate)
+                My.Settings.set2AlertDue = DateAdd(strInterval, My.Settings.setAlertDelay, dtActivate)
             Else
                 ' disabled alerts get the smallest date value
                 My.Settings.set2AlertDue = Date.MinValue
             End If
 
-            My.Settings.set2AlarmDue = DateAdd(strInterval, CInt(My.Settings.setAlarmDelay), dtActivate)
+            My.Settings.set2AlarmDue = DateAdd(strInterval, My.Settings.setAlarmDelay, dtActivate)
 
             If My.Settings.setCheckInEnabled Then
                 ' trigger first checkin
                 If My.Settings.set2CheckInLast.Year = 1 Then
-                    My.Settings.set2CheckInNext = DateAdd(strInterval, CInt(My.Settings.setCheckInDelay), dtActivate)
+                    My.Settings.set2CheckInNext = DateAdd(strInterval, My.Settings.setCheckInDelay, dtActivate)
                     subTriggerCheckin()
                     My.Settings.set2CheckInLast = Now
                 End If
-                My.Settings.set2CheckInNext = DateAdd(strInterval, CInt(My.Settings.setCheckInDelay), dtActivate)
+                My.Settings.set2CheckInNext = DateAdd(strInterval, My.Settings.setCheckInDelay, dtActivate)
             Else
                 ' disabled checkins get the smallest date value
                 My.Settings.set2CheckInNext = Date.MinValue
@@ -249,11 +249,11 @@ Public Class frmScreen
         End Try
     End Sub
 
-    Function funShowStatus(ByVal blT As Boolean) As String
+    Function funShowStatus(ByVal blDone As Boolean) As String
         ' returns relevant string depending on occurred condition
         Dim strReturn As String = "?"
         Try
-            If blT Then
+            If blDone Then
                 strReturn = " (done)"
             Else
                 strReturn = " (pending)"
@@ -325,10 +325,10 @@ Public Class frmScreen
             tblHeader.Width = Me.Width
             tblFooter.Width = Me.Width
             tblBody.Width = Me.Width
-            ' 200 matches the two fixed 200-pixel side columns of the header and footer tables.
-            ' Example: a 1920-pixel form leaves 1520 pixels for the centre.
-            lHeader.Width = Me.Width - (2 * 200)
-            lFooter.Width = Me.Width - (2 * 200)
+            ' cMarginWidth matches the two fixed 200-pixel side columns of the header and footer
+            ' tables. Example: a 1920-pixel form leaves 1520 pixels for the centre.
+            lHeader.Width = Me.Width - (2 * cMarginWidth)
+            lFooter.Width = Me.Width - (2 * cMarginWidth)
 
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -394,7 +394,7 @@ Public Class frmScreen
 
                 ' set text to page status
                 If Not IsNothing(wbBody.StatusText) Then
-                    strStatus = wbBody.StatusText.ToString
+                    strStatus = wbBody.StatusText
                     If strStatus <> "" Then _
                        lURKStatus.Text = "Page status: " & strStatus
                 End If
@@ -456,7 +456,7 @@ Public Class frmScreen
                 My.Settings.set2CheckInLast = Now
                 ' The next check-in is counted from the moment this one was sent, not from the
                 ' previous due time.
-                My.Settings.set2CheckInNext = DateAdd(strInterval, CInt(My.Settings.setCheckInDelay), Now)
+                My.Settings.set2CheckInNext = DateAdd(strInterval, My.Settings.setCheckInDelay, Now)
                 subWriteSettings()
                 wbBody.Refresh()
             End If
@@ -481,7 +481,7 @@ Public Class frmScreen
             ' Once the alarm stage is reached the footer shows the stage text alone, since no
             ' countdown remains.
             If blStageAlarm Then
-                lFooter.Text = (strStage)
+                lFooter.Text = strStage
             Else
                 lFooter.Text = strStage & ": " & funTrimTimeSpanString(tsCountDown.ToString)
             End If
@@ -502,7 +502,7 @@ Public Class frmScreen
                              As TimeSpan
         ' returns the time left from dtNow until dtThen
 
-        Return (dtThen.Subtract(dtNow))
+        Return dtThen.Subtract(dtNow)
 
     End Function
     Public Sub subScreenReset()
