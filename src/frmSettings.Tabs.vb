@@ -430,10 +430,10 @@ Partial Public Class frmSettings
         Finally
         End Try
     End Sub
-    Private Sub upBellDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udBellDelay.ValueChanged
-        Call upBellDelay_Update()
+    Private Sub udBellDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udBellDelay.ValueChanged
+        Call udBellDelay_Update()
     End Sub
-    Private Sub upBellDelay_Update()
+    Private Sub udBellDelay_Update()
         Try
             ' The delay is counted in hours from when the screensaver starts.
             lTestBell.Text = "Scheduled to ring " & udBellDelay.Value & " hours after 2CUROK screensaver starts."

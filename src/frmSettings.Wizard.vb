@@ -111,10 +111,7 @@ Partial Public Class frmSettings
             If IsNothing(My.Settings.setEmailPassword) Then
                 txtEmailPassword.Text = ""
             Else
-                Dim pwd As Byte() = My.Settings.setEmailPassword
-                If Not IsNothing(pwd) Then
-                    txtEmailPassword.Text = funDecrypt(pwd)
-                End If
+                txtEmailPassword.Text = funDecrypt(My.Settings.setEmailPassword)
             End If
             txtEmailDomain.Text = My.Settings.setEmailDomain
 
@@ -204,7 +201,7 @@ Partial Public Class frmSettings
             udCheckInDelay_Update()
             udAlarmDelay_Update()
             udAlertDelay_Update()
-            upBellDelay_Update()
+            udBellDelay_Update()
             chkCheckInEnable_Update()
             chkAlertEnable_Update()
             udBellAwake_Update()
