@@ -282,7 +282,7 @@ Partial Public Class frmSettings
 
         Try
             'check for the install
-            Dim regCheckNet As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Microsoft\\.NETFramework\\policy\\v2.0", False)
+            Dim regCheckNet As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\.NETFramework\policy\v2.0", False)
             If regCheckNet Is Nothing Then
                 MsgBox(".Net version 2.0 was not found.", MsgBoxStyle.OkOnly, My.Application.Info.Title)
                 chkReqNet.CheckState = CheckState.Unchecked
