@@ -14,10 +14,7 @@ Partial Public Class frmSettings
             Call subWait(3)
 
             Dim iReturn As Integer = MsgBox("Did your computer make a sound?", MsgBoxStyle.YesNo, My.Application.Info.Title)
-            ' MsgBox returns a MsgBoxResult, and it matches DialogResult.Yes because both enums
-            ' give Yes the value 6. The same comparison is used in every yes/no prompt on this
-            ' form.
-            If iReturn = Windows.Forms.DialogResult.Yes Then
+            If iReturn = MsgBoxResult.Yes Then
                 ' The button is hidden only on Yes. A No keeps it visible so the user can run the
                 ' check again, and the checkbox is cleared.
                 cmdReqAudio.Visible = False
@@ -39,7 +36,7 @@ Partial Public Class frmSettings
             ' Each checklist prompt follows the same rule: Yes ticks the box and hides the button,
             ' No clears the box.
             Dim iReturn As Integer = MsgBox("Do you understand that your computer must remain on and the 2CUROK screensaver must be active in order for it to work?", MsgBoxStyle.YesNo, My.Application.Info.Title)
-            If iReturn = Windows.Forms.DialogResult.Yes Then
+            If iReturn = MsgBoxResult.Yes Then
                 cmdReqOn.Visible = False
                 chkReqOn.CheckState = CheckState.Checked
             Else
@@ -56,7 +53,7 @@ Partial Public Class frmSettings
 
         Try
             Dim iReturn As Integer = MsgBox("Do you have an email account and know the settings needed for it to work?", MsgBoxStyle.YesNo, My.Application.Info.Title)
-            If iReturn = Windows.Forms.DialogResult.Yes Then
+            If iReturn = MsgBoxResult.Yes Then
                 cmdReqAccount.Visible = False
                 chkReqAccount.CheckState = CheckState.Checked
             Else
@@ -73,7 +70,7 @@ Partial Public Class frmSettings
 
         Try
             Dim iReturn As Integer = MsgBox("Do you have the email addresses of the people who will check on you if you are immobilised?", MsgBoxStyle.YesNo, My.Application.Info.Title)
-            If iReturn = Windows.Forms.DialogResult.Yes Then
+            If iReturn = MsgBoxResult.Yes Then
                 cmdReqTo.Visible = False
                 chkReqTo.CheckState = CheckState.Checked
             Else
@@ -506,7 +503,7 @@ Partial Public Class frmSettings
         Try
             'pop up the web site
             Dim iReturn As Integer = MsgBox("Please use the help pages on the website www.wellbeing-check.example." & vbCrLf & "Do you want to visit the online 2CUROK web help pages?", MsgBoxStyle.YesNo, My.Application.Info.Title)
-            If iReturn = Windows.Forms.DialogResult.Yes Then
+            If iReturn = MsgBoxResult.Yes Then
                 ' The inner Try means a failed browser launch shows a short message instead of the
                 ' full exception text. The outer catch then only covers the prompt itself.
                 Try
